@@ -1,0 +1,207 @@
+Imports System.Xml
+Imports System.Xml.Linq
+Partial Public Class AddFileForm
+    Inherits System.Windows.Forms.Form
+
+    Private Sub AdddFileForm_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        ' DilSecenekleri has to run first because DilDegistirme only copies the fields it fills.
+        DilSecenekleri()
+        DilDegistirme()
+
+        Try
+            Dim DokumanXml As XDocument
+            DokumanXml = XDocument.Load(Application.StartupPath + "\xml\support.xml")
+
+            cmbCovertTo.Items.Clear()
+            ' Each child of "servers" must be an element with a "data" attribute. Other node kinds
+            ' fail the cast, and a missing attribute fails on .Value, which sends both cases to
+            ' the Catch.
+            For Each n In DokumanXml.Root.Descendants("servers").Nodes
+                Dim eleman As XElement = n
+                cmbCovertTo.Items.Add(eleman.Attribute("data").Value)
+            Next
+            ' Throws when support.xml lists no formats, which also lands in the Catch.
+            cmbCovertTo.SelectedIndex = 0
+        Catch ex As Exception
+
+            MessageBox.Show("XML işlenirken hata oluştu")
+            Me.Close()
+        End Try
+        ' Passes Nothing for sender and e, so that handler must not read either one.
+        cmbCovertTo_SelectedIndexChanged(Nothing, Nothing)
+    End Sub
+
+    Public Sub DilSecenekleri()
+
+        Dim MenuIni As New IniFiles(Application.StartupPath & "\Language\Language.ini")
+        ' The language name read here picks the per-language file, so "English" loads
+        ' Language\English.ini.
+        Dim DilAdi As String = MenuIni.Getir("Menu", "MevcutDil", "")
+        Dim Mevcut As New IniFiles(Application.StartupPath & "\Language\" & DilAdi & ".ini")
+
+        DilStatusPending = Mevcut.Getir("Status", "StatusPending", "")
+        DilQualityLevel5 = Mevcut.Getir("AddFile", "QualityLevel5", "")
+        DilQualityLevel4 = Mevcut.Getir("AddFile", "QualityLevel4", "")
+        DilQualityLevel3 = Mevcut.Getir("AddFile", "QualityLevel3", "")
+        DilQualityLevel2 = Mevcut.Getir("AddFile", "QualityLevel2", "")
+        DilQualityLevel1 = Mevcut.Getir("AddFile", "QualityLevel1", "")
+        DilPropertiesTitle = Mevcut.Getir("AddFile", "PropertiesTitle", "")
+        DilAudioTitle = Mevcut.Getir("AddFile", "AudioTitle", "")
+        DilVideoTitle = Mevcut.Getir("AddFile", "VideoTitle", "")
+        DilQualityLowTitle = Mevcut.Getir("AddFile", "QualityLowTitle", "")
+        DilQualityHighTitle = Mevcut.Getir("AddFile", "QualityHighTitle", "")
+        DilQualityTitle = Mevcut.Getir("AddFile", "QualityTitle", "")
+        DilQualityHighTitle = Mevcut.Getir("AddFile", "QualityHighTitle", "")
+        DilQualityTitle = Mevcut.Getir("AddFile", "QualityTitle", "")
+        DilListViewSource = Mevcut.Getir("ListView", "ListViewSource", "")
+        DilListViewTarget = Mevcut.Getir("ListView", "ListViewTarget", "")
+        DilConvertTitle = Mevcut.Getir("AddFile", "ConvertTitle", "")
+        DilMoutTitle = Mevcut.Getir("AddFile", "MoutTitle", "")
+        DilOpenButton = Mevcut.Getir("AddFile", "OpenButton", "")
+        DilSaveButton = Mevcut.Getir("AddFile", "SaveButton", "")
+        DilOkButton = Mevcut.Getir("AddFile", "OkButton", "")
+        DilCancelButton = Mevcut.Getir("AddFile", "CancelButton", "")
+        DilAudioBitrate = Mevcut.Getir("AddFile", "AudioBitrate", "")
+        DilAudioSamplerate = Mevcut.Getir("AddFile", "AudioSamplerate", "")
+        DilAudioChannels = Mevcut.Getir("AddFile", "AudioChannels", "")
+        DilAudioCodec = Mevcut.Getir("AddFile", "AudioCodec", "")
+        DilVideoBitrate = Mevcut.Getir("AddFile", "VideoBitrate", "")
+        DilVideoFramerate = Mevcut.Getir("AddFile", "VideoFramerate", "")
+        DilVideoCodec = Mevcut.Getir("AddFile", "VideoCodec", "")
+        DilStatusBarAdd = Mevcut.Getir("StatusBar", "StatusBarAdd", "")
+
+    End Sub
+    Public Sub DilDegistirme()
+        lblQuality.Text = DilQualityLevel5
+        grpProperties.Text = DilPropertiesTitle
+        lblLow.Text = DilQualityLowTitle
+        lblHigh.Text = DilQualityHighTitle
+        GroupBox2.Text = DilQualityTitle
+        ' Language strings are stored without the colon, so it is appended here.
+        lblSourceFile.Text = DilListViewSource & ":"
+        lblOutputFile.Text = DilListViewTarget & ":"
+        lblConvert.Text = DilConvertTitle & ":"
+        chkMout.Text = DilMoutTitle
+        btnOpen.Text = DilOpenButton
+        btnSave.Text = DilSaveButton
+        btnOk.Text = DilOkButton
+        btnCancel.Text = DilCancelButton
+        lblAudioBitrate.Text = DilAudioBitrate
+        lblAudioSamplerate.Text = DilAudioSamplerate
+        lblAudioChannels.Text = DilAudioChannels
+        lblAudioCodec.Text = DilAudioCodec
+        lblVideoBitrate.Text = DilVideoBitrate
+        lblVideoFramerate.Text = DilVideoFramerate
+        lblVideoCodec.Text = DilVideoCodec
+        Me.Text = DilStatusBarAdd
+    End Sub
+    Private Sub btnOpen_Click(sender As System.Object, e As System.EventArgs) Handles btnOpen.Click
+        dlgOpen.ShowDialog()
+
+    End Sub
+    Private Sub dlgOpen_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles dlgOpen.FileOk
+        ' FileOk runs after the current choice is accepted, so this setting only affects later
+        ' showings of the dialog.
+        dlgOpen.CheckFileExists = True
+        txtOpen.Text = dlgOpen.FileName
+
+        Dim Kaynak As System.IO.FileInfo = My.Computer.FileSystem.GetFileInfo(dlgOpen.FileName)
+        Dim Uzanti As String = cmbCovertTo.SelectedItem.ToString
+        ' The format item must hold its extension in parentheses. For example, "MP4 (.mp4)" splits
+        ' into "MP4 " and ".mp4)", and ".mp4" is kept. An item without "(" makes index 1 throw.
+        Dim Bolunmus() As String = Uzanti.Split("(")
+        Dim TamUzanti As String = Bolunmus(1)
+        TemizUzanti = TamUzanti.Replace(")", "")
+
+        Dim isim As String = Kaynak.Name
+        Dim dosya As String = IO.Path.GetFileNameWithoutExtension(isim)
+
+        ' The output goes beside the source. For example, C:\v\clip.avi with ".mp4" gives
+        ' C:\v\clip_mout.mp4 when chkMout is checked, else C:\v\clip.mp4. It is built only here,
+        ' so changing chkMout or the format later leaves txtSave unchanged.
+        If chkMout.Checked = True Then txtSave.Text = Kaynak.DirectoryName & "\" & dosya & "_mout" & TemizUzanti Else txtSave.Text = Kaynak.DirectoryName & "\" & dosya & TemizUzanti
+
+    End Sub
+
+    Private Sub btnOk_Click(sender As System.Object, e As System.EventArgs) Handles btnOk.Click
+
+        ' The quality is taken from the label's text, which Load sets to the level-5 string.
+        Dim QualityLevel As String = lblQuality.Text
+        Dim AudioBitrate As String
+        Dim AudioSamplerate As String
+        Dim AudioChannels As String
+        Dim AudioCodec As String
+        Dim ConvertTo As String = cmbCovertTo.SelectedItem.ToString
+        Dim VideoBitrate As String
+        Dim VideoFramerate As String
+        Dim VideoCodec As String
+        Dim SourceFile As String = txtOpen.Text
+        Dim OutputFile As String = txtSave.Text
+        ' The row number is 1-based, so with 3 rows already listed the new row gets "4".
+        Dim Total As Integer = MainForm.ListView1.Items.Count.ToString
+        ' A new job starts pending, with zero elapsed and remaining time.
+        Dim TimeRemaining As String = "00:00:00"
+        Dim TimeTaken As String = "00:00:00"
+        Dim ProcessStatus As String = DilStatusPending
+
+        Dim CalculateTax As Boolean
+
+        If CalculateTax = True Then
+            Dim dtOptainTime As DateTime = DateTime.Now
+            Dim dtTimeBefore As Date = Now()
+            Dim dtTimeTaken As TimeSpan = dtOptainTime.Subtract(dtTimeBefore.ToString("h:mm:ss tt"))
+            TimeTaken = String.Format("{0}hr : {1}min : {2}sec", dtTimeTaken.Hours, dtTimeTaken.Minutes, dtTimeTaken.Seconds)
+        End If
+
+        ' Reads the dialog's file name, which FileOk also copied into txtOpen.
+        Dim Kaynak As System.IO.FileInfo = My.Computer.FileSystem.GetFileInfo(dlgOpen.FileName)
+        ' Converting to Integer rounds rather than truncates, so 2560 bytes (2.5 KB) becomes 2 and
+        ' 3584 bytes (3.5 KB) becomes 4.
+        Dim file_size As Integer = Kaynak.Length / 1024
+        Dim item As ListViewItem = MainForm.ListView1.Items.Add(Total + 1)
+
+        AudioBitrate = cmbAudioBitrate.SelectedItem
+        AudioSamplerate = cmbAudioSamplerate.SelectedItem
+        AudioChannels = cmbAudioChannels.SelectedItem
+        AudioCodec = cmbAudioCodec.SelectedItem
+        VideoBitrate = cmbVideoBitrate.SelectedItem
+        VideoFramerate = cmbVideoFramerate.SelectedItem
+        VideoCodec = cmbVideoCodec.SelectedItem
+
+        ' The order here fixes each value's column index in the row, and any code reading the row
+        ' by index must use the same order.
+        item.SubItems.AddRange(New String() {ProcessStatus, QualityLevel, ConvertTo, SourceFile, OutputFile, file_size & " KB", "% 0", TimeTaken, AudioBitrate, AudioSamplerate, AudioChannels, AudioCodec, VideoBitrate, VideoFramerate, VideoCodec})
+        ' The start commands are enabled because the list now holds at least one pending job.
+        MainForm.MenuStart.Enabled = True
+        MainForm.SolMenuStart.Enabled = True
+
+        Me.Close()
+
+    End Sub
+
+    Private Sub btnCancel_Click(sender As System.Object, e As System.EventArgs) Handles btnCancel.Click
+        Me.Close()
+    End Sub
+
+    Private Sub btnSave_Click(sender As System.Object, e As System.EventArgs) Handles btnSave.Click
+        ' Builds a single filter such as "MP4 (.mp4)|*.mp4" from the chosen format.
+        dlgSave.Filter = cmbCovertTo.SelectedItem.ToString & "|" & "*" & TemizUzanti
+        dlgSave.ShowDialog()
+    End Sub
+
+    Private Sub dlgSave_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles dlgSave.FileOk
+        ' These options, like DefaultExt, take effect only the next time the dialog is shown.
+        dlgSave.OverwritePrompt = True
+        dlgSave.DereferenceLinks = True
+        dlgSave.CreatePrompt = True
+        dlgSave.DefaultExt = TemizUzanti
+        txtSave.Text = dlgSave.FileName
+    End Sub
+
+    Private Sub trkQuality_Scroll(sender As System.Object, e As System.EventArgs) Handles trkQuality.Scroll
+
+        ' Reuses the format-change handler with Nothing arguments, under the same rule as in Load.
+        cmbCovertTo_SelectedIndexChanged(Nothing, Nothing)
+    End Sub
+
+End Class
