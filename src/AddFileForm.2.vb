@@ -204,4 +204,35 @@ Partial Public Class AddFileForm
         cmbCovertTo_SelectedIndexChanged(Nothing, Nothing)
     End Sub
 
+    Private Sub cmbCovertTo_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cmbCovertTo.SelectedIndexChanged
+        lblQuality.Text = {DilQualityLevel1, DilQualityLevel2, DilQualityLevel3, DilQualityLevel4, DilQualityLevel5}(trkQuality.Value - 1)
+
+        ' The extension is taken as startConversion takes it: "AC3 File(.ac3)" gives ".ac3" and "ac3".
+        TemizUzanti = cmbCovertTo.SelectedItem.ToString.Split("(")(1).Replace(")", "")
+        CodecUzanti = TemizUzanti.Replace(".", "")
+
+        ' Each format's values, lowest first: audio bitrate, samplerate, channels and codec, then
+        ' video bitrate, framerate and codec. A codec equal to the extension, such as "ac3" for
+        ' .ac3, adds no -acodec or -vcodec, and an audio format keeps no video.
+        Dim Degerler() As String = Nothing
+        Select Case cmbCovertTo.SelectedItem.ToString
+            Case "AC3 File(.ac3)" : Degerler = {"96k|128k|192k|256k|384k", "32000|44100|48000", "1 (Mono)|2 (Stereo)", "ac3", "0", "25", "ac3"}
+            Case "MP3 File(.mp3)" : Degerler = {"64k|96k|128k|192k|320k", "22050|32000|44100|48000", "1 (Mono)|2 (Stereo)", "mp3", "0", "25", "mp3"}
+            Case "Mobile Phone 3GP Mono(.3gp)" : Degerler = {"24k|32k|48k|64k|96k", "16000|22050|32000", "1 (Mono)", "aac", "96k|128k|192k|256k|384k", "12|15|20|25", "h264(avc)-base"}
+            Case "MP4 H.264 Video(.mp4)" : Degerler = {"96k|128k|160k|192k|256k", "44100|48000", "1 (Mono)|2 (Stereo)", "aac", "500k|800k|1200k|2000k|3000k", "24|25|30", "h264(avc)-base|h264(avc)|h264(avc)-hq"}
+            Case "AVI Xvid Video(.avi)" : Degerler = {"96k|128k|160k|192k|256k", "44100|48000", "1 (Mono)|2 (Stereo)", "mp3", "500k|800k|1200k|1600k|2400k", "24|25|30", "xvid"}
+            Case "MPEG-1 Video(.mpg)" : Degerler = {"96k|128k|160k|192k|224k", "32000|44100|48000", "1 (Mono)|2 (Stereo)", "mp3", "500k|800k|1150k|1500k|2000k", "24|25|30", "MPEG-I"}
+            Case "DVD MPEG-2 Video(.vob)" : Degerler = {"192k|224k|256k|384k|448k", "48000", "1 (Mono)|2 (Stereo)", "ac3", "2000k|3000k|4000k|6000k|8000k", "25|30", "MPEG-II"}
+            Case "PSP Video(.mp4)" : Degerler = {"64k|96k|128k", "24000|48000", "2 (Stereo)", "aac", "300k|500k|768k", "25|30", "psp"}
+        End Select
+
+        ' Level 5 selects each list's last (highest) value and level 1 its first.
+        Dim Listeler() As ComboBox = {cmbAudioBitrate, cmbAudioSamplerate, cmbAudioChannels, cmbAudioCodec, cmbVideoBitrate, cmbVideoFramerate, cmbVideoCodec}
+        For k As Integer = 0 To Listeler.Length - 1
+            Listeler(k).Items.Clear()
+            Listeler(k).Items.AddRange(Degerler(k).Split("|"))
+            Listeler(k).SelectedIndex = Math.Round((trkQuality.Value - 1) * (Listeler(k).Items.Count - 1) / 4)
+        Next
+    End Sub
+
 End Class
