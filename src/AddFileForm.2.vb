@@ -208,14 +208,15 @@ Partial Public Class AddFileForm
         lblQuality.Text = {DilQualityLevel1, DilQualityLevel2, DilQualityLevel3, DilQualityLevel4, DilQualityLevel5}(trkQuality.Value - 1)
 
         ' The extension is taken as startConversion takes it: "AC3 File(.ac3)" gives ".ac3" and "ac3".
-        TemizUzanti = cmbCovertTo.SelectedItem.ToString.Split("(")(1).Replace(")", "")
+        Dim Secilen As String = cmbCovertTo.SelectedItem.ToString
+        TemizUzanti = Secilen.Split("(")(1).Replace(")", "")
         CodecUzanti = TemizUzanti.Replace(".", "")
 
         ' Each format's values, lowest first: audio bitrate, samplerate, channels and codec, then
         ' video bitrate, framerate and codec. A codec equal to the extension, such as "ac3" for
         ' .ac3, adds no -acodec or -vcodec, and an audio format keeps no video.
         Dim Degerler() As String = Nothing
-        Select Case cmbCovertTo.SelectedItem.ToString
+        Select Case Secilen
             Case "AC3 File(.ac3)" : Degerler = {"96k|128k|192k|256k|384k", "32000|44100|48000", "1 (Mono)|2 (Stereo)", "ac3", "0", "25", "ac3"}
             Case "MP3 File(.mp3)" : Degerler = {"64k|96k|128k|192k|320k", "22050|32000|44100|48000", "1 (Mono)|2 (Stereo)", "mp3", "0", "25", "mp3"}
             Case "Mobile Phone 3GP Mono(.3gp)" : Degerler = {"24k|32k|48k|64k|96k", "16000|22050|32000", "1 (Mono)", "aac", "96k|128k|192k|256k|384k", "12|15|20|25", "h264(avc)-base"}

@@ -32,7 +32,7 @@ Public Class IniFiles
         Dim Satirlar As New List(Of String)
         If File.Exists(DosyaYolu) Then Satirlar.AddRange(File.ReadAllLines(DosyaYolu))
         Dim BolumSonu As Integer
-        Dim Sira As Integer = AnahtarSirasi(Satirlar.ToArray(), Bolum, Anahtar, BolumSonu)
+        Dim Sira As Integer = AnahtarSirasi(Satirlar, Bolum, Anahtar, BolumSonu)
         If Sira >= 0 Then
             Satirlar(Sira) = Anahtar & "=" & Deger
         Else
@@ -49,10 +49,10 @@ Public Class IniFiles
     ''' Returns the line index of the key in [Bolum], or -1. BolumSonu gets the index after the
     ''' section's last non-blank line, or -1 when the section is missing.
     ''' </summary>
-    Private Function AnahtarSirasi(ByVal Satirlar() As String, ByVal Bolum As String, ByVal Anahtar As String, ByRef BolumSonu As Integer) As Integer
+    Private Function AnahtarSirasi(ByVal Satirlar As IList(Of String), ByVal Bolum As String, ByVal Anahtar As String, ByRef BolumSonu As Integer) As Integer
         Dim Mevcut As String = Nothing
         BolumSonu = -1
-        For i As Integer = 0 To Satirlar.Length - 1
+        For i As Integer = 0 To Satirlar.Count - 1
             Dim Satir As String = Satirlar(i).Trim()
             If Satir.StartsWith("[") AndAlso Satir.EndsWith("]") Then
                 Mevcut = Satir.Substring(1, Satir.Length - 2).Trim()
