@@ -205,6 +205,7 @@ Partial Public Class AddFileForm
     End Sub
 
     Private Sub cmbCovertTo_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cmbCovertTo.SelectedIndexChanged
+        If cmbCovertTo.SelectedItem Is Nothing Then Exit Sub
         lblQuality.Text = {DilQualityLevel1, DilQualityLevel2, DilQualityLevel3, DilQualityLevel4, DilQualityLevel5}(trkQuality.Value - 1)
 
         ' The extension is taken as startConversion takes it: "AC3 File(.ac3)" gives ".ac3" and "ac3".

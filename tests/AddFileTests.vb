@@ -87,4 +87,28 @@ Public Class AddFileTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub AddWithoutSupportXmlShowsItsMessageClosesAndTheMainWindowGoesOn()
+        Dim Xml As String = Path.Combine(Application.StartupPath, "xml", "support.xml")
+        File.Move(Xml, Xml & ".away")
+        Try
+            Using Program As New RunningProgram()
+                Program.Main.BeginInvoke(New Action(Sub() Program.Main.MenuAdd.PerformClick()))
+                Dim Message As Form = Nothing
+                Assert.True(Program.WaitFor(Function()
+                                                Message = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso Not TypeOf f Is CaldeDex.MainForm AndAlso Not TypeOf f Is CaldeDex.AddFileForm)
+                                                Return Message IsNot Nothing
+                                            End Function, 30))
+                Program.Ui(Sub() Message.Close())
+                Assert.True(Program.WaitFor(Function() Not Message.Visible AndAlso Program.Main.MenuAdd.Enabled, 30))
+                Program.Ui(Sub()
+                               Assert.False(Program.Main.IsDisposed)
+                               Assert.False(Application.OpenForms.OfType(Of CaldeDex.AddFileForm)().Any(Function(f) f.Visible))
+                           End Sub)
+            End Using
+        Finally
+            File.Move(Xml & ".away", Xml)
+        End Try
+    End Sub
+
 End Class

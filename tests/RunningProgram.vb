@@ -31,8 +31,10 @@ Friend Class RunningProgram
         Dim Deadline As Date = Now.AddSeconds(30)
         Do While Main Is Nothing AndAlso Now < Deadline
             Thread.Sleep(100)
+            ' Under Mono a form can be visible before its handle belongs to the UI thread; until
+            ' InvokeRequired is True, Invoke would run a step on this thread instead.
             Try
-                Main = Application.OpenForms.OfType(Of CaldeDex.MainForm)().FirstOrDefault(Function(f) f.Visible AndAlso Not f.IsDisposed)
+                Main = Application.OpenForms.OfType(Of CaldeDex.MainForm)().FirstOrDefault(Function(f) f.Visible AndAlso Not f.IsDisposed AndAlso f.InvokeRequired)
             Catch ex As InvalidOperationException
             End Try
         Loop
