@@ -100,10 +100,10 @@ Public Class AddFileTests
                                                 Return Message IsNot Nothing
                                             End Function, 30))
                 Program.Ui(Sub() Message.Close())
-                Assert.True(Program.WaitFor(Function() Not Message.Visible AndAlso Program.Main.MenuAdd.Enabled, 30))
+                Assert.True(Program.WaitFor(Function() Not Message.Visible AndAlso Not Application.OpenForms.OfType(Of CaldeDex.AddFileForm)().Any(Function(f) f.Visible), 30))
                 Program.Ui(Sub()
                                Assert.False(Program.Main.IsDisposed)
-                               Assert.False(Application.OpenForms.OfType(Of CaldeDex.AddFileForm)().Any(Function(f) f.Visible))
+                               Assert.True(Program.Main.MenuAdd.Enabled)
                            End Sub)
             End Using
         Finally
