@@ -153,7 +153,9 @@ Partial Public Class AddFileForm
             TimeTaken = String.Format("{0}hr : {1}min : {2}sec", dtTimeTaken.Hours, dtTimeTaken.Minutes, dtTimeTaken.Seconds)
         End If
 
-        ' Reads the dialog's file name, which FileOk also copied into txtOpen.
+        ' Reads the dialog's file name, which FileOk also copied into txtOpen. Until a source is
+        ' chosen, OK adds no row and the window stays open.
+        If Not IO.File.Exists(dlgOpen.FileName) Then Exit Sub
         Dim Kaynak As System.IO.FileInfo = My.Computer.FileSystem.GetFileInfo(dlgOpen.FileName)
         ' Converting to Integer rounds rather than truncates, so 2560 bytes (2.5 KB) becomes 2 and
         ' 3584 bytes (3.5 KB) becomes 4.

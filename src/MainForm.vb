@@ -15,6 +15,9 @@ Public Class MainForm
     'Kullanılacak özellikler
     Private _TotalFrames As Integer
 
+    ' The row that startConversion is converting, which Stop marks canceled.
+    Private IslenenSatir As ListViewItem
+
     'Dış işlemlerde kullanılacak olan olay
     Public Event Progress(ByVal ProgressPercent As Integer, ByVal TimeRemaining As String)
 
@@ -75,19 +78,18 @@ Public Class MainForm
 
 
     Public Function startConversion() As Object
-        ' startConversion runs on the BackgroundWorker thread and touches ListView1, the menus and
-        ' the status label directly. This turns off the check that would otherwise throw
-        ' InvalidOperationException on those calls.
-        Control.CheckForIllegalCrossThreadCalls = False
-
-        MenuStart.Enabled = False
-        MenuRemove.Enabled = False
-        MenuClear.Enabled = False
-        MenuStop.Enabled = True
-        SolMenuStart.Enabled = False
-        SolMenuRemove.Enabled = False
-        SolMenuClear.Enabled = False
-        SolMenuStop.Enabled = True
+        ' startConversion runs on the BackgroundWorker thread, so it reaches ListView1, the menus
+        ' and the status label through Invoke, on the thread that owns them.
+        Invoke(New MethodInvoker(Sub()
+                                     MenuStart.Enabled = False
+                                     MenuRemove.Enabled = False
+                                     MenuClear.Enabled = False
+                                     MenuStop.Enabled = True
+                                     SolMenuStart.Enabled = False
+                                     SolMenuRemove.Enabled = False
+                                     SolMenuClear.Enabled = False
+                                     SolMenuStop.Enabled = True
+                                 End Sub))
 
         ' SubItems indices follow the column order built in MainForm_Load and MenuClear. Indices 0
         ' to 8 are visible, and 9 to 15 are zero-width columns carrying the encoder settings. Rows
@@ -95,22 +97,23 @@ Public Class MainForm
         For i As Integer = 0 To ListView1.Items.Count - 1
 
             'ListView ögelerini birer birer seçerek ffmpeg exe dosyasına gönderiyoruz.
-            Dim kaynakdosya As String = ListView1.Items(i).SubItems(0).Text
-            Dim audioquality As String = ListView1.Items(i).SubItems(1).Text
-            Dim videoquality As String = ListView1.Items(i).SubItems(2).Text
-            Dim outputextension As String = ListView1.Items(i).SubItems(3).Text
-            Dim sourcefile As String = ListView1.Items(i).SubItems(4).Text
-            Dim targetfile As String = ListView1.Items(i).SubItems(5).Text
-            Dim targetsize As String = ListView1.Items(i).SubItems(6).Text
-            Dim targetpercent As String = ListView1.Items(i).SubItems(7).Text
-            Dim targetelapsed As String = ListView1.Items(i).SubItems(8).Text
-            Dim audiobitrate As String = ListView1.Items(i).SubItems(9).Text  'Ses Bitreyti
-            Dim audiosamplerate As String = ListView1.Items(i).SubItems(10).Text 'Ses Örneklem Oranı
-            Dim audiochannels As String = ListView1.Items(i).SubItems(11).Text 'Ses Kanalı
-            Dim audiocodec As String = ListView1.Items(i).SubItems(12).Text 'Ses Kodlayıcı
-            Dim videobitrate As String = ListView1.Items(i).SubItems(13).Text 'Video Bitreyti
-            Dim videoframerate As String = ListView1.Items(i).SubItems(14).Text 'Video Kare Oranı
-            Dim videocodec As String = ListView1.Items(i).SubItems(15).Text 'Video Kodlayıcı
+            IslenenSatir = Invoke(New Func(Of Integer, ListViewItem)(Function(Sira) ListView1.Items(Sira)), i)
+            Dim kaynakdosya As String = IslenenSatir.SubItems(0).Text
+            Dim audioquality As String = IslenenSatir.SubItems(1).Text
+            Dim videoquality As String = IslenenSatir.SubItems(2).Text
+            Dim outputextension As String = IslenenSatir.SubItems(3).Text
+            Dim sourcefile As String = IslenenSatir.SubItems(4).Text
+            Dim targetfile As String = IslenenSatir.SubItems(5).Text
+            Dim targetsize As String = IslenenSatir.SubItems(6).Text
+            Dim targetpercent As String = IslenenSatir.SubItems(7).Text
+            Dim targetelapsed As String = IslenenSatir.SubItems(8).Text
+            Dim audiobitrate As String = IslenenSatir.SubItems(9).Text  'Ses Bitreyti
+            Dim audiosamplerate As String = IslenenSatir.SubItems(10).Text 'Ses Örneklem Oranı
+            Dim audiochannels As String = IslenenSatir.SubItems(11).Text 'Ses Kanalı
+            Dim audiocodec As String = IslenenSatir.SubItems(12).Text 'Ses Kodlayıcı
+            Dim videobitrate As String = IslenenSatir.SubItems(13).Text 'Video Bitreyti
+            Dim videoframerate As String = IslenenSatir.SubItems(14).Text 'Video Kare Oranı
+            Dim videocodec As String = IslenenSatir.SubItems(15).Text 'Video Kodlayıcı
 
             ' -ac takes a channel count, so the label is stripped. For example, "2 (Stereo)"
             ' becomes "2".
@@ -134,7 +137,7 @@ Public Class MainForm
 
             'Listedeki yazıları değiştiriyoruz.
 
-            ListView1.Items(i).SubItems(1).Text = DilStatusContinues
+            Invoke(New MethodInvoker(Sub() IslenenSatir.SubItems(1).Text = DilStatusContinues))
 
 
             'Geçen zamanı almak için kullanılıyor.
@@ -151,7 +154,7 @@ Public Class MainForm
             Me.CodecUzanti = TemizUzanti2.Replace(".", "")
 
             SlowAnalyze(sourcefile)
-            lblDurumCubugu.Text = DilStatusContinuesLong
+            Invoke(New MethodInvoker(Sub() lblDurumCubugu.Text = DilStatusContinuesLong))
             Dim targetname, floadext As String
 
             'Ffmpeg.exe nin bulunduğu yol kritik önem taşıyor
@@ -235,20 +238,22 @@ Public Class MainForm
 
                 ' Formats elapsed time as hh:mm:ss. For example, 3725 s gives "01:02:05". Hours do
                 ' not wrap, so a run over a day shows "25:..".
-                ListView1.Items(i).SubItems(8).Text = String.Format("{0:00}:{1:00}:{2:00}", ElapsedTime.Hours, ElapsedTime.Minutes Mod 60, ElapsedTime.Seconds Mod 60)
+                Invoke(New MethodInvoker(Sub()
+                                             IslenenSatir.SubItems(8).Text = String.Format("{0:00}:{1:00}:{2:00}", ElapsedTime.Hours, ElapsedTime.Minutes Mod 60, ElapsedTime.Seconds Mod 60)
 
-                Dim YuzdeKarsılastırmak As Integer
-                ' Relies on the cell holding the "% n" form written below. The leftover number
-                ' text is converted to Integer implicitly.
-                YuzdeKarsılastırmak = ListView1.Items(i).SubItems(7).Text.Replace("% ", "")
+                                             Dim YuzdeKarsılastırmak As Integer
+                                             ' Relies on the cell holding the "% n" form written below. The leftover number
+                                             ' text is converted to Integer implicitly.
+                                             YuzdeKarsılastırmak = IslenenSatir.SubItems(7).Text.Replace("% ", "")
 
-                ' -------------------------------------- Yuzdeye göre yazılsın mı kontrol --------------------------------------
-                If YuzdeKarsılastırmak < YuzdeKarsiligi And YuzdeKarsiligi <= 100 Then
-                    ListView1.Items(i).SubItems(7).Text = "% " & YuzdeKarsiligi
-                End If
+                                             ' -------------------------------------- Yuzdeye göre yazılsın mı kontrol --------------------------------------
+                                             If YuzdeKarsılastırmak < YuzdeKarsiligi And YuzdeKarsiligi <= 100 Then
+                                                 IslenenSatir.SubItems(7).Text = "% " & YuzdeKarsiligi
+                                             End If
+                                         End Sub))
                 ' -------------------------------------- Okunacak hata dizgisinin biterip bitmediini kontrol --------------------
 
-            Loop Until proc.HasExited And StandartError = Nothing Or StandartError = ""
+            Loop Until proc.HasExited And StandartError Is Nothing
 
             Try
                 ' GetFileInfo returns an object even for a missing path. The Length read throws
@@ -256,42 +261,50 @@ Public Class MainForm
                 ' judged only by the target file existing.
                 Dim fInfo As System.IO.FileInfo = My.Computer.FileSystem.GetFileInfo(targetfile)
                 Dim dosyaboyut As Integer = fInfo.Length / 1024
-                ListView1.Items(i).SubItems(1).Text = DilStatusCompleted
-                ListView1.Items(i).SubItems(7).Text = "% 100"
-                lblDurumCubugu.Text = DilStatusCompleted
+                Invoke(New MethodInvoker(Sub()
+                                             IslenenSatir.SubItems(1).Text = DilStatusCompleted
+                                             IslenenSatir.SubItems(7).Text = "% 100"
+                                             lblDurumCubugu.Text = DilStatusCompleted
+                                         End Sub))
             Catch ex As Exception
-                ListView1.Items(i).SubItems(1).Text = DilStatusError
-                ListView1.Items(i).SubItems(7).Text = "% 0"
-                ListView1.Items(i).SubItems(8).Text = "00:00:00"
-                lblDurumCubugu.Text = DilStatusErrorLong
+                Invoke(New MethodInvoker(Sub()
+                                             IslenenSatir.SubItems(1).Text = DilStatusError
+                                             IslenenSatir.SubItems(7).Text = "% 0"
+                                             IslenenSatir.SubItems(8).Text = "00:00:00"
+                                             lblDurumCubugu.Text = DilStatusErrorLong
+                                         End Sub))
             End Try
 
             ' All rows are recoloured after every job: red for error, green for completed, any
             ' other status unchanged. The test compares against the current language's status
             ' strings.
-            For Each Listitems As ListViewItem In ListView1.Items
+            Invoke(New MethodInvoker(Sub()
+                                         For Each Listitems As ListViewItem In ListView1.Items
 
-                If Listitems.SubItems(1).Text = DilStatusError Then
-                    Listitems.BackColor = Color.Red
-                ElseIf Listitems.SubItems(1).Text = DilStatusCompleted Then
-                    Listitems.BackColor = Color.Green
-                End If
+                                             If Listitems.SubItems(1).Text = DilStatusError Then
+                                                 Listitems.BackColor = Color.Red
+                                             ElseIf Listitems.SubItems(1).Text = DilStatusCompleted Then
+                                                 Listitems.BackColor = Color.Green
+                                             End If
 
-            Next
+                                         Next
+                                     End Sub))
 
         Next
 
         ' -------------------------------------- Is Done GUI --------------------
 
-        MenuStart.Enabled = True
-        MenuRemove.Enabled = True
-        MenuClear.Enabled = True
-        SolMenuRemove.Enabled = True
-        SolMenuClear.Enabled = True
+        Invoke(New MethodInvoker(Sub()
+                                     MenuStart.Enabled = True
+                                     MenuRemove.Enabled = True
+                                     MenuClear.Enabled = True
+                                     SolMenuRemove.Enabled = True
+                                     SolMenuClear.Enabled = True
 
-        MenuStop.Enabled = False
-        SolMenuStart.Enabled = True
-        SolMenuStop.Enabled = False
+                                     MenuStop.Enabled = False
+                                     SolMenuStart.Enabled = True
+                                     SolMenuStop.Enabled = False
+                                 End Sub))
 
         Return 0
     End Function
@@ -327,6 +340,9 @@ Public Class MainForm
         Uzunluk = ""
         Farkalar = ""
         BosOrtam = ""
+        ' A source with no frame count leaves 0, so GetPercent returns 0 rather than measuring
+        ' against the previous file's total.
+        _TotalFrames = 0
 
         Dim FrameDeğeri As String
 
@@ -586,8 +602,7 @@ Public Class MainForm
 
     ''' <summary>
     ''' Any error jumps to errors, and the normal path falls through to it after Kill. Both paths
-    ''' end with the same menu state. With no selected row, SelectedItems(0) raises, so execution
-    ''' skips straight to errors, past the Kill call.
+    ''' end with the same menu state. The row marked canceled is the one being converted.
     ''' </summary>
     Private Sub MenuStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuStop.Click
         On Error GoTo errors
@@ -595,7 +610,7 @@ Public Class MainForm
         ' CancelAsync only sets CancellationPending. The running encoder is ended by proc.Kill.
         BackgroundWorker1.CancelAsync()
         If MenuStart.Enabled = False Then
-            ListView1.SelectedItems(0).SubItems(1).Text = DilStatusCanceled
+            IslenenSatir.SubItems(1).Text = DilStatusCanceled
             lblDurumCubugu.Text = DilStatusCanceled
 
             '--------- Okey
@@ -773,8 +788,7 @@ errors:
             Dim TemizUzanti1 As String = TamUzanti(1)
             AddFileForm.TemizUzanti = TemizUzanti1.Replace(")", "")
 
-            Dim dosyayolubitenoktayiekleme() As String = DosyaBilgileri.Name.Split(".")
-            Dim path As String = dosyayolubitenoktayiekleme(0)
+            Dim path As String = IO.Path.GetFileNameWithoutExtension(DosyaBilgileri.Name)
             AddFileForm.txtSave.Text = DosyaBilgileri.DirectoryName & "\" & path & "_mout" & AddFileForm.TemizUzanti
             AddFileForm.Show()
         End If
@@ -801,8 +815,7 @@ errors:
             Dim TemizUzanti1 As String = TamUzanti(1)
             AddFileForm.TemizUzanti = TemizUzanti1.Replace(")", "")
 
-            Dim dosyayolubitenoktayiekleme() As String = DosyaBilgileri.Name.Split(".")
-            Dim path As String = dosyayolubitenoktayiekleme(0)
+            Dim path As String = IO.Path.GetFileNameWithoutExtension(DosyaBilgileri.Name)
             AddFileForm.txtSave.Text = DosyaBilgileri.DirectoryName & "\" & path & "_mout" & AddFileForm.TemizUzanti
             AddFileForm.Show()
         End If

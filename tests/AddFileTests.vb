@@ -34,6 +34,8 @@ Public Class AddFileTests
             Program.Ui(Sub()
                            Program.Main.MenuAdd.PerformClick()
                            Dim Add As CaldeDex.AddFileForm = Program.Forms.AddFileForm
+                           Add.btnOk.PerformClick()
+                           Assert.True(Add.Visible)
                            Add.trkQuality.Value = 1
                            RunningProgram.Raise(Add.trkQuality, "OnScroll", EventArgs.Empty)
                            Assert.Equal(RunningProgram.Text("AddFile", "QualityLevel1"), Add.lblQuality.Text)

@@ -41,7 +41,7 @@ Public Class ConversionTests
     End Sub
 
     <Fact>
-    Public Sub StopDuringARunKillsFfmpegCancelsTheSelectedRowAndStartRunsAgain()
+    Public Sub StopDuringARunKillsFfmpegCancelsTheRunningRowAndStartRunsAgain()
         Dim LongSource As String = RunningProgram.MakeVideo("long.avi", 300)
         Dim ShortSource As String = RunningProgram.MakeVideo("short.avi", 1)
         Using Program As New RunningProgram()
@@ -50,10 +50,7 @@ Public Class ConversionTests
             Assert.True(Program.WaitFor(Function() Program.Main.ListView1.Items(0).SubItems(7).Text <> "% 0"))
             Assert.Equal(RunningProgram.Text("Status", "StatusContinues"), Cell(Program, 0, 1))
 
-            Program.Ui(Sub()
-                           Program.Main.ListView1.Items(0).Selected = True
-                           Program.Main.MenuStop.PerformClick()
-                       End Sub)
+            Program.Ui(Sub() Program.Main.MenuStop.PerformClick())
             Assert.Equal(RunningProgram.Text("Status", "StatusCanceled"), Cell(Program, 0, 1))
             Assert.True(Program.Ui(Function() Program.Main.MenuStart.Enabled AndAlso Not Program.Main.MenuStop.Enabled))
             Dim Ffmpeg As Process = CType(GetType(CaldeDex.MainForm).GetField("proc", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Program.Main), Process)

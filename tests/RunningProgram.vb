@@ -16,6 +16,8 @@ Friend Class RunningProgram
     Friend ReadOnly Main As CaldeDex.MainForm
 
     Friend Sub New()
+        ' As under a debugger, a control touched from a thread other than its own throws.
+        Control.CheckForIllegalCrossThreadCalls = True
         If UiThread Is Nothing Then
             UiThread = New Thread(Sub()
                                       Do
