@@ -8,7 +8,7 @@ Partial Class AddFileForm
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AddFileForm))
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.cmbCovertTo = New System.Windows.Forms.ComboBox()
+        Me.cmbConvertTo = New System.Windows.Forms.ComboBox()
         Me.lblConvert = New System.Windows.Forms.Label()
         Me.lblOutputFile = New System.Windows.Forms.Label()
         Me.lblSourceFile = New System.Windows.Forms.Label()
@@ -49,7 +49,7 @@ Partial Class AddFileForm
         '
         'GroupBox1
         '
-        Me.GroupBox1.Controls.Add(Me.cmbCovertTo)
+        Me.GroupBox1.Controls.Add(Me.cmbConvertTo)
         Me.GroupBox1.Controls.Add(Me.lblConvert)
         Me.GroupBox1.Location = New System.Drawing.Point(70, 11)
         Me.GroupBox1.Margin = New System.Windows.Forms.Padding(2, 2, 2, 2)
@@ -59,15 +59,15 @@ Partial Class AddFileForm
         Me.GroupBox1.TabIndex = 0
         Me.GroupBox1.TabStop = False
         '
-        'cmbCovertTo
+        'cmbConvertTo
         '
-        Me.cmbCovertTo.Font = New System.Drawing.Font("Segoe UI", 10.2!)
-        Me.cmbCovertTo.FormattingEnabled = True
-        Me.cmbCovertTo.Location = New System.Drawing.Point(94, 22)
-        Me.cmbCovertTo.Margin = New System.Windows.Forms.Padding(2, 2, 2, 2)
-        Me.cmbCovertTo.Name = "cmbCovertTo"
-        Me.cmbCovertTo.Size = New System.Drawing.Size(243, 27)
-        Me.cmbCovertTo.TabIndex = 1
+        Me.cmbConvertTo.Font = New System.Drawing.Font("Segoe UI", 10.2!)
+        Me.cmbConvertTo.FormattingEnabled = True
+        Me.cmbConvertTo.Location = New System.Drawing.Point(94, 22)
+        Me.cmbConvertTo.Margin = New System.Windows.Forms.Padding(2, 2, 2, 2)
+        Me.cmbConvertTo.Name = "cmbConvertTo"
+        Me.cmbConvertTo.Size = New System.Drawing.Size(243, 27)
+        Me.cmbConvertTo.TabIndex = 1
         '
         'lblConvert
         '
@@ -452,7 +452,7 @@ Partial Class AddFileForm
     End Sub
     Friend WithEvents GroupBox1 As GroupBox
     Friend WithEvents lblConvert As Label
-    Friend WithEvents cmbCovertTo As ComboBox
+    Friend WithEvents cmbConvertTo As ComboBox
     Friend WithEvents lblOutputFile As Label
     Friend WithEvents lblSourceFile As Label
     Friend WithEvents txtSave As TextBox

@@ -3,7 +3,7 @@ Imports System.Xml.Linq
 Partial Public Class AddFileForm
     Inherits System.Windows.Forms.Form
 
-    Private Sub AdddFileForm_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub AddFileForm_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' DilSecenekleri has to run first because DilDegistirme only copies the fields it fills.
         DilSecenekleri()
         DilDegistirme()
@@ -12,23 +12,23 @@ Partial Public Class AddFileForm
             Dim DokumanXml As XDocument
             DokumanXml = XDocument.Load(Application.StartupPath + "\xml\support.xml")
 
-            cmbCovertTo.Items.Clear()
+            cmbConvertTo.Items.Clear()
             ' Each child of "servers" must be an element with a "data" attribute. Other node kinds
             ' fail the cast, and a missing attribute fails on .Value, which sends both cases to
             ' the Catch.
             For Each n In DokumanXml.Root.Descendants("servers").Nodes
                 Dim eleman As XElement = n
-                cmbCovertTo.Items.Add(eleman.Attribute("data").Value)
+                cmbConvertTo.Items.Add(eleman.Attribute("data").Value)
             Next
             ' Throws when support.xml lists no formats, which also lands in the Catch.
-            cmbCovertTo.SelectedIndex = 0
+            cmbConvertTo.SelectedIndex = 0
         Catch ex As Exception
 
             MessageBox.Show("XML işlenirken hata oluştu")
             Me.Close()
         End Try
         ' Passes Nothing for sender and e, so that handler must not read either one.
-        cmbCovertTo_SelectedIndexChanged(Nothing, Nothing)
+        cmbConvertTo_SelectedIndexChanged(Nothing, Nothing)
     End Sub
 
     Public Sub DilSecenekleri()
@@ -106,7 +106,7 @@ Partial Public Class AddFileForm
         txtOpen.Text = dlgOpen.FileName
 
         Dim Kaynak As System.IO.FileInfo = My.Computer.FileSystem.GetFileInfo(dlgOpen.FileName)
-        Dim Uzanti As String = cmbCovertTo.SelectedItem.ToString
+        Dim Uzanti As String = cmbConvertTo.SelectedItem.ToString
         ' The format item must hold its extension in parentheses. For example, "MP4 (.mp4)" splits
         ' into "MP4 " and ".mp4)", and ".mp4" is kept. An item without "(" makes index 1 throw.
         Dim Bolunmus() As String = Uzanti.Split("(")
@@ -131,7 +131,7 @@ Partial Public Class AddFileForm
         Dim AudioSamplerate As String
         Dim AudioChannels As String
         Dim AudioCodec As String
-        Dim ConvertTo As String = cmbCovertTo.SelectedItem.ToString
+        Dim ConvertTo As String = cmbConvertTo.SelectedItem.ToString
         Dim VideoBitrate As String
         Dim VideoFramerate As String
         Dim VideoCodec As String
@@ -187,7 +187,7 @@ Partial Public Class AddFileForm
 
     Private Sub btnSave_Click(sender As System.Object, e As System.EventArgs) Handles btnSave.Click
         ' Builds a single filter such as "MP4 (.mp4)|*.mp4" from the chosen format.
-        dlgSave.Filter = cmbCovertTo.SelectedItem.ToString & "|" & "*" & TemizUzanti
+        dlgSave.Filter = cmbConvertTo.SelectedItem.ToString & "|" & "*" & TemizUzanti
         dlgSave.ShowDialog()
     End Sub
 
@@ -203,15 +203,15 @@ Partial Public Class AddFileForm
     Private Sub trkQuality_Scroll(sender As System.Object, e As System.EventArgs) Handles trkQuality.Scroll
 
         ' Reuses the format-change handler with Nothing arguments, under the same rule as in Load.
-        cmbCovertTo_SelectedIndexChanged(Nothing, Nothing)
+        cmbConvertTo_SelectedIndexChanged(Nothing, Nothing)
     End Sub
 
-    Private Sub cmbCovertTo_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cmbCovertTo.SelectedIndexChanged
-        If cmbCovertTo.SelectedItem Is Nothing Then Exit Sub
+    Private Sub cmbConvertTo_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cmbConvertTo.SelectedIndexChanged
+        If cmbConvertTo.SelectedItem Is Nothing Then Exit Sub
         lblQuality.Text = {DilQualityLevel1, DilQualityLevel2, DilQualityLevel3, DilQualityLevel4, DilQualityLevel5}(trkQuality.Value - 1)
 
         ' The extension is taken as startConversion takes it: "AC3 File(.ac3)" gives ".ac3" and "ac3".
-        Dim Secilen As String = cmbCovertTo.SelectedItem.ToString
+        Dim Secilen As String = cmbConvertTo.SelectedItem.ToString
         TemizUzanti = Secilen.Split("(")(1).Replace(")", "")
         CodecUzanti = TemizUzanti.Replace(".", "")
 

@@ -8,9 +8,9 @@ Public Class AddFileTests
                            Dim Main As CaldeDex.MainForm = Program.Main
                            Main.MenuAdd.PerformClick()
                            Dim Add As CaldeDex.AddFileForm = Program.Forms.AddFileForm
-                           Assert.Contains("Mobile Phone 3GP Mono(.3gp)", Add.cmbCovertTo.Items.Cast(Of String)())
+                           Assert.Contains("Mobile Phone 3GP Mono(.3gp)", Add.cmbConvertTo.Items.Cast(Of String)())
                            Assert.Equal("ac3", Add.cmbAudioCodec.SelectedItem)
-                           Add.cmbCovertTo.SelectedItem = "MP4 H.264 Video(.mp4)"
+                           Add.cmbConvertTo.SelectedItem = "MP4 H.264 Video(.mp4)"
                            Add.dlgOpen.FileName = Source
                            RunningProgram.Raise(Add.dlgOpen, "OnFileOk", New System.ComponentModel.CancelEventArgs())
                            Assert.Equal(Path.GetDirectoryName(Source) & "\add_mout.mp4", Add.txtSave.Text)
@@ -41,7 +41,7 @@ Public Class AddFileTests
                            Assert.Equal(RunningProgram.Text("AddFile", "QualityLevel1"), Add.lblQuality.Text)
                            Assert.Equal({"96k", "32000", "1 (Mono)"}, {Add.cmbAudioBitrate.SelectedItem, Add.cmbAudioSamplerate.SelectedItem, Add.cmbAudioChannels.SelectedItem})
 
-                           Add.cmbCovertTo.SelectedItem = "AVI Xvid Video(.avi)"
+                           Add.cmbConvertTo.SelectedItem = "AVI Xvid Video(.avi)"
                            Assert.Equal({"mp3", "500k", "24", "xvid"}, {Add.cmbAudioCodec.SelectedItem, Add.cmbVideoBitrate.SelectedItem, Add.cmbVideoFramerate.SelectedItem, Add.cmbVideoCodec.SelectedItem})
 
                            Add.chkMout.Checked = False

@@ -77,7 +77,7 @@ Friend Class RunningProgram
         Ui(Sub()
                Main.MenuAdd.PerformClick()
                Dim Add As CaldeDex.AddFileForm = Forms.AddFileForm
-               Add.cmbCovertTo.SelectedItem = Format
+               Add.cmbConvertTo.SelectedItem = Format
                Add.trkQuality.Value = Level
                Raise(Add.trkQuality, "OnScroll", EventArgs.Empty)
                Add.dlgOpen.FileName = Source
