@@ -110,8 +110,7 @@ Partial Public Class AddFileForm
         ' The format item must hold its extension in parentheses. For example, "MP4 (.mp4)" splits
         ' into "MP4 " and ".mp4)", and ".mp4" is kept. An item without "(" makes index 1 throw.
         Dim Bolunmus() As String = Uzanti.Split("(")
-        Dim TamUzanti As String = Bolunmus(1)
-        TemizUzanti = TamUzanti.Replace(")", "")
+        TemizUzanti = Bolunmus(1).Replace(")", "")
 
         Dim isim As String = Kaynak.Name
         Dim dosya As String = IO.Path.GetFileNameWithoutExtension(isim)
@@ -138,18 +137,18 @@ Partial Public Class AddFileForm
         Dim SourceFile As String = txtOpen.Text
         Dim OutputFile As String = txtSave.Text
         ' The row number is 1-based, so with 3 rows already listed the new row gets "4".
-        Dim Total As Integer = MainForm.ListView1.Items.Count.ToString
+        Dim Total As Integer = MainForm.ListView1.Items.Count
         ' A new job starts pending, with zero elapsed and remaining time.
         Dim TimeRemaining As String = "00:00:00"
         Dim TimeTaken As String = "00:00:00"
         Dim ProcessStatus As String = DilStatusPending
 
-        Dim CalculateTax As Boolean
+        Dim CalculateTimeTaken As Boolean
 
-        If CalculateTax = True Then
-            Dim dtOptainTime As DateTime = DateTime.Now
+        If CalculateTimeTaken = True Then
+            Dim dtObtainTime As DateTime = DateTime.Now
             Dim dtTimeBefore As Date = Now()
-            Dim dtTimeTaken As TimeSpan = dtOptainTime.Subtract(dtTimeBefore.ToString("h:mm:ss tt"))
+            Dim dtTimeTaken As TimeSpan = dtObtainTime.Subtract(dtTimeBefore.ToString("h:mm:ss tt"))
             TimeTaken = String.Format("{0}hr : {1}min : {2}sec", dtTimeTaken.Hours, dtTimeTaken.Minutes, dtTimeTaken.Seconds)
         End If
 
