@@ -98,15 +98,9 @@ Public Class MainForm
 
             'ListView ögelerini birer birer seçerek ffmpeg exe dosyasına gönderiyoruz.
             IslenenSatir = Invoke(New Func(Of Integer, ListViewItem)(Function(Sira) ListView1.Items(Sira)), i)
-            Dim kaynakdosya As String = IslenenSatir.SubItems(0).Text
-            Dim audioquality As String = IslenenSatir.SubItems(1).Text
-            Dim videoquality As String = IslenenSatir.SubItems(2).Text
             Dim outputextension As String = IslenenSatir.SubItems(3).Text
             Dim sourcefile As String = IslenenSatir.SubItems(4).Text
             Dim targetfile As String = IslenenSatir.SubItems(5).Text
-            Dim targetsize As String = IslenenSatir.SubItems(6).Text
-            Dim targetpercent As String = IslenenSatir.SubItems(7).Text
-            Dim targetelapsed As String = IslenenSatir.SubItems(8).Text
             Dim audiobitrate As String = IslenenSatir.SubItems(9).Text  'Ses Bitreyti
             Dim audiosamplerate As String = IslenenSatir.SubItems(10).Text 'Ses Örneklem Oranı
             Dim audiochannels As String = IslenenSatir.SubItems(11).Text 'Ses Kanalı
@@ -147,56 +141,54 @@ Public Class MainForm
             ' "(" is ".ac3)", TemizUzanti becomes ".ac3" and CodecUzanti "ac3". Text without "("
             ' makes TamUzanti(1) throw.
             Dim TamUzanti() As String = outputextension.Split("(")
-            Dim TemizUzanti1 As String = TamUzanti(1)
-            Me.TemizUzanti = TemizUzanti1.Replace(")", "")
+            Me.TemizUzanti = TamUzanti(1).Replace(")", "")
 
-            Dim TemizUzanti2 As String = Me.TemizUzanti
-            Me.CodecUzanti = TemizUzanti2.Replace(".", "")
+            Me.CodecUzanti = Me.TemizUzanti.Replace(".", "")
 
             SlowAnalyze(sourcefile)
             Invoke(New MethodInvoker(Sub() lblDurumCubugu.Text = DilStatusContinuesLong))
-            Dim targetname, floadext As String
+            Dim arguments, ffmpegpath As String
 
             'Ffmpeg.exe nin bulunduğu yol kritik önem taşıyor
             '-------------------------------- Yol ------------------------------------
-            floadext = Application.StartupPath & "\ffmpeg.exe"
+            ffmpegpath = Application.StartupPath & "\ffmpeg.exe"
 
             'Hız olayındaki katsayı bu değişkene veriliyor
             Dim upscale As Integer = 2
 
             Dim ss As New ProcessStartInfo
-            targetname = " -i " & Chr(34) & sourcefile & Chr(34) & " "
+            arguments = " -i " & Chr(34) & sourcefile & Chr(34) & " "
 
             'Hz, mono/stereo ve kbp ses kalitelerinin ifadeye eklenmesi
-            targetname = targetname & "-ar " & audiosamplerate & " -ac " & audiochannels & " -ab " & audiobitrate & " "
+            arguments = arguments & "-ar " & audiosamplerate & " -ac " & audiochannels & " -ab " & audiobitrate & " "
 
             'Dönüştürmek için seçilen ses kodlayıcının, zaten var olan kodlayıcıyla aynı olması
             'işlem yapılmadan direk yapıştırma olayını engeller.
             If CodecUzanti = audiocodec Then
             Else
-                targetname = targetname & "-acodec " & audiocodec & " "
+                arguments = arguments & "-acodec " & audiocodec & " "
             End If
 
-            targetname = targetname & "-b " & videobitrate & " -r " & videoframerate & ""
+            arguments = arguments & "-b " & videobitrate & " -r " & videoframerate & ""
 
             'Burada PSP formatının eşsiz durumu mpeg-4-avc profilinin elle yapılandırılması gerekmektedir.
 
             If (videocodec = "psp") Then
-                targetname = targetname & " -f " & videocodec & " "
+                arguments = arguments & " -f " & videocodec & " "
             Else
                 If CodecUzanti = videocodec Then
                 Else
-                    targetname = targetname & " -vcodec " & videocodec & " "
+                    arguments = arguments & " -vcodec " & videocodec & " "
                 End If
             End If
 
             ' The result has this shape: -i "src" -ar R -ac C -ab B [-acodec X] -b V -r F [-vcodec
             ' Y | -f psp] -y "target". -y overwrites an existing target without asking.
-            targetname = targetname & " -y " & Chr(34) & targetfile & Chr(34)
+            arguments = arguments & " -y " & Chr(34) & targetfile & Chr(34)
 
 
-            ss.FileName = floadext
-            ss.Arguments = targetname
+            ss.FileName = ffmpegpath
+            ss.Arguments = arguments
             ' Redirection requires UseShellExecute False. Progress is read from stderr only.
             ss.UseShellExecute = False
             ss.WindowStyle = ProcessWindowStyle.Hidden
@@ -785,8 +777,7 @@ errors:
             ' istediğimiz format eşitleseydi hata mesajı çıkacaktı.
             Dim VarsayilanUzanti As String = "AC3 File(.ac3)"
             Dim TamUzanti() As String = VarsayilanUzanti.Split("(")
-            Dim TemizUzanti1 As String = TamUzanti(1)
-            AddFileForm.TemizUzanti = TemizUzanti1.Replace(")", "")
+            AddFileForm.TemizUzanti = TamUzanti(1).Replace(")", "")
 
             Dim path As String = IO.Path.GetFileNameWithoutExtension(DosyaBilgileri.Name)
             AddFileForm.txtSave.Text = DosyaBilgileri.DirectoryName & "\" & path & "_mout" & AddFileForm.TemizUzanti
@@ -812,8 +803,7 @@ errors:
             ' istediğimiz format eşitleseydi hata mesajı çıkacaktı.
             Dim VarsayilanUzanti As String = "Mobile Phone 3GP Mono(.3gp)"
             Dim TamUzanti() As String = VarsayilanUzanti.Split("(")
-            Dim TemizUzanti1 As String = TamUzanti(1)
-            AddFileForm.TemizUzanti = TemizUzanti1.Replace(")", "")
+            AddFileForm.TemizUzanti = TamUzanti(1).Replace(")", "")
 
             Dim path As String = IO.Path.GetFileNameWithoutExtension(DosyaBilgileri.Name)
             AddFileForm.txtSave.Text = DosyaBilgileri.DirectoryName & "\" & path & "_mout" & AddFileForm.TemizUzanti
