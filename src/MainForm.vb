@@ -28,7 +28,7 @@ Public Class MainForm
     Public logfilename As String
     Dim _seconds As Integer
     Public Dilregne As String
-    Public anlamadadik As String
+    Public MevcutDil As String
 
     '------------------ Arayüz Değişkenleri ----------------------
     'Ust Menu Degiskenleri
@@ -580,7 +580,7 @@ Public Class MainForm
         startConversion()
     End Sub
 
-    Private Sub ExitToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuExit.Click
+    Private Sub MenuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuExit.Click
         Me.Close()
     End Sub
 
@@ -588,7 +588,7 @@ Public Class MainForm
         AddFileForm.Show()
     End Sub
 
-    Private Sub AboutToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuAbout.Click
+    Private Sub MenuAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuAbout.Click
         HakkindaForm.Show()
     End Sub
 
@@ -817,9 +817,9 @@ errors:
     Public Sub DilSecenekleri()
         ' ---------------- İstediğiniz dili değiştirmek için kodla ----------------
         Dim iniDosyasi As New IniFiles(Application.StartupPath & "\Language\Language.ini")
-        anlamadadik = iniDosyasi.Getir("Menu", "MevcutDil", "")
+        MevcutDil = iniDosyasi.Getir("Menu", "MevcutDil", "")
 
-        Dim iniDosyasi2 As New IniFiles(Application.StartupPath & "\Language\" & anlamadadik & ".ini")
+        Dim iniDosyasi2 As New IniFiles(Application.StartupPath & "\Language\" & MevcutDil & ".ini")
 
         DilMenuAdd = iniDosyasi2.Getir("Menu", "MenuAdd", "")
         DilMenuRemove = iniDosyasi2.Getir("Menu", "MenuRemove", "")
