@@ -318,27 +318,21 @@ Public Class MainForm
         Output = proc3.StandardError
 
         Dim UzunlukArr() As String
-        Dim FarkaArr() As String
-        Dim BosArr() As String
+        Dim Parcalar() As String
+        Dim SaniyeArr() As String
         Dim HizArr() As String
         Dim KaliteArr() As String
         Dim BoyutArr() As String
         Dim BitrateArr() As String
 
         Dim Uzunluk As String
-        Dim Farkalar As String
-        Dim BosOrtam As String
+        Dim Saniye As String
 
         Uzunluk = ""
-        Farkalar = ""
-        BosOrtam = ""
+        Saniye = ""
         ' A source with no frame count leaves 0, so GetPercent returns 0 rather than measuring
         ' against the previous file's total.
         _TotalFrames = 0
-
-        Dim FrameDeğeri As String
-
-        FrameDeğeri = ""
 
         ' The whole stderr stream is read before WaitForExit. A redirected pipe that is not
         ' drained can fill and block the child process.
@@ -352,23 +346,17 @@ Public Class MainForm
                     ' The line is split on "=". The first non-empty space-separated token after
                     ' the first "=" is taken as the frame count, and the one after the fifth "="
                     ' as seconds. Fewer than seven pieces throws into the Catch.
-                    FarkaArr = videoStreamText.Split("=")
+                    Parcalar = videoStreamText.Split("=")
 
-                    UzunlukArr = FarkaArr(1).Split(" ")
-                    HizArr = FarkaArr(2).Split(" ")
-                    KaliteArr = FarkaArr(3).Split(" ")
-                    BoyutArr = FarkaArr(4).Split(" ")
-                    BosArr = FarkaArr(5).Split(" ")
-                    BitrateArr = FarkaArr(6).Split(" ")
+                    UzunlukArr = Parcalar(1).Split(" ")
+                    HizArr = Parcalar(2).Split(" ")
+                    KaliteArr = Parcalar(3).Split(" ")
+                    BoyutArr = Parcalar(4).Split(" ")
+                    SaniyeArr = Parcalar(5).Split(" ")
+                    BitrateArr = Parcalar(6).Split(" ")
 
                     Dim UzunlukYapılsınmı As Boolean = False
                     Dim SaniyeYapılsınmı As Boolean = False
-                    Dim BosYapılsınmı As Boolean = False
-
-                    Dim OncekiAdim As Boolean = False
-                    Dim OncekiBosluk As Boolean = False
-
-                    Dim OncekiSaniye As Boolean = False
 
                     ' The flag keeps the first non-empty token. Leading pads such as "  250" split
                     ' into empty strings ahead of the number.
@@ -379,9 +367,9 @@ Public Class MainForm
                         End If
                     Next
 
-                    For intr2 As Integer = 0 To BosArr.Count - 1 Step 1
-                        If BosArr(intr2) <> "" And Not SaniyeYapılsınmı Then
-                            BosOrtam = BosArr(intr2)
+                    For intr2 As Integer = 0 To SaniyeArr.Count - 1 Step 1
+                        If SaniyeArr(intr2) <> "" And Not SaniyeYapılsınmı Then
+                            Saniye = SaniyeArr(intr2)
                             SaniyeYapılsınmı = True
                         End If
                     Next
@@ -395,8 +383,8 @@ Public Class MainForm
         End While
         ' Each progress line overwrites the tokens, so the last line seen decides. The value is
         ' kept only when it is numeric.
-        If IsNumeric(BosOrtam) Then
-            _seconds = CInt(BosOrtam)
+        If IsNumeric(Saniye) Then
+            _seconds = CInt(Saniye)
         End If
 
         If IsNumeric(Uzunluk) Then
@@ -438,12 +426,12 @@ Public Class MainForm
 
             If videoStreamText.Contains("Duration:") Then
 
-                Dim karelerinaraligi() As String
-                karelerinaraligi = videoStreamText.Split(New Char() {" "c, ","c})
+                Dim durationtokens() As String
+                durationtokens = videoStreamText.Split(New Char() {" "c, ","c})
 
                 ' Relies on a fixed token position after splitting on spaces and commas. A
                 ' different layout of the Duration line changes which token lands at index 3.
-                Dim durationtext As String = karelerinaraligi(3)
+                Dim durationtext As String = durationtokens(3)
 
                 Dim durationparts() As String
                 durationparts = durationtext.Split(New Char() {":"c})
@@ -466,11 +454,10 @@ Public Class MainForm
             If videoStreamText.Contains(" fps,") Then
 
                 Try
-                    Dim galbahh() As String
-                    galbahh = videoStreamText.Split(New Char() {" "c, ","c})
+                    Dim fpstokens() As String
+                    fpstokens = videoStreamText.Split(New Char() {" "c, ","c})
                     ' Frame rate is read from a fixed token position on the " fps," line.
-                    Dim karedegerinin1 As String = galbahh(20)
-                    karedeger = karedegerinin1
+                    karedeger = fpstokens(20)
                 Catch ex As Exception
                     proc2.Close()
                     Return False
@@ -527,34 +514,29 @@ Public Class MainForm
             ' Lines without "frame=" return 0 so the caller's rising-only check ignores them.
             If Cout.Contains("frame=") Then
 
-                Dim FrameArr() As String
-                Dim SecondArr() As String
-                Dim TimeArr() As String
-                Dim GainArr() As String
-                Dim DbArr() As String
-                Dim BitreteArr() As String
-                Dim SonArr() As String
+                Dim Parcalar() As String
+                Dim UzunlukArr() As String
+                Dim HizArr() As String
+                Dim KaliteArr() As String
+                Dim BoyutArr() As String
+                Dim SaniyeArr() As String
+                Dim BitrateArr() As String
 
-                FrameArr = Cout.Split("=")
+                Parcalar = Cout.Split("=")
 
-                SecondArr = FrameArr(1).Split(" ")
-                TimeArr = FrameArr(2).Split(" ")
-                GainArr = FrameArr(3).Split(" ")
-                DbArr = FrameArr(4).Split(" ")
-                BitreteArr = FrameArr(5).Split(" ")
-                SonArr = FrameArr(6).Split(" ")
+                UzunlukArr = Parcalar(1).Split(" ")
+                HizArr = Parcalar(2).Split(" ")
+                KaliteArr = Parcalar(3).Split(" ")
+                BoyutArr = Parcalar(4).Split(" ")
+                SaniyeArr = Parcalar(5).Split(" ")
+                BitrateArr = Parcalar(6).Split(" ")
 
-                Dim BosYapılsınmı As Boolean = False
-                Dim BosRent As Boolean = False
-                Dim IntırRent As Boolean = False
-                Dim SaniyeRent As Boolean = False
-                Dim OncekiBosluk As Boolean = False
                 Dim OncekiAdim As Boolean = False
 
-                For intssr As Integer = 0 To SecondArr.Count - 1 Step 1
+                For intssr As Integer = 0 To UzunlukArr.Count - 1 Step 1
 
-                    If SecondArr(intssr) <> "" And Not OncekiAdim Then
-                        currentframe = CInt(SecondArr(intssr))
+                    If UzunlukArr(intssr) <> "" And Not OncekiAdim Then
+                        currentframe = CInt(UzunlukArr(intssr))
                         OncekiAdim = True
                     End If
                 Next
