@@ -209,10 +209,10 @@ Partial Public Class AddFileForm
         If cmbConvertTo.SelectedItem Is Nothing Then Exit Sub
         lblQuality.Text = {DilQualityLevel1, DilQualityLevel2, DilQualityLevel3, DilQualityLevel4, DilQualityLevel5}(trkQuality.Value - 1)
 
-        ' The extension is taken as startConversion takes it: "AC3 File(.ac3)" gives ".ac3" and "ac3".
+        ' The extension is taken as startConversion takes it: "AC3 File(.ac3)" gives ".ac3", which
+        ' Save's filter and default extension use.
         Dim Secilen As String = cmbConvertTo.SelectedItem.ToString
         TemizUzanti = Secilen.Split("(")(1).Replace(")", "")
-        CodecUzanti = TemizUzanti.Replace(".", "")
 
         ' Each format's values, lowest first: audio bitrate, samplerate, channels and codec, then
         ' video bitrate, framerate and codec. A codec equal to the extension, such as "ac3" for
